@@ -1,0 +1,84 @@
+Public Class FormMail
+    Public etat As Boolean
+
+    Private Sub FormMail_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+        ' Reaches the form even when a text box has focus only because the designer sets
+        ' KeyPreview to True.
+        If e.KeyCode = Keys.F1 Then FormMain.AideToolStripMenuItem_Click(sender, e)
+    End Sub
+
+
+    Private Sub FormMail_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Tip.MakeToolTipMail()
+
+        ' Mémorisation des chaines
+        Me.TextBoxFrom.Text = My.Settings.Mail_From
+        Me.TextBoxTo.Text = My.Settings.Mail_To
+        Me.TextBoxSMTP.Text = My.Settings.Mail_SMTP
+        Me.TextBoxObjet.Text = My.Settings.Mail_Object
+        Me.TextBoxMessage.Text = My.Settings.Mail_Message
+
+    End Sub
+
+    Public Sub ButtonEnvoi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonEnvoi.Click
+        ' This local hides the public field. It starts True, and only the CSV write below is
+        ' handed it, so the final message also reflects that write.
+        Dim etat As Boolean = True
+
+        ' Mémorisation des chaines
+        My.Settings.Mail_From = Me.TextBoxFrom.Text
+        My.Settings.Mail_To = Me.TextBoxTo.Text
+        My.Settings.Mail_SMTP = Me.TextBoxSMTP.Text
+        My.Settings.Mail_Object = Me.TextBoxObjet.Text
+        My.Settings.Mail_Message = Me.TextBoxMessage.Text
+        ' Saved before sending, so the entered values persist even when the send fails.
+        My.Settings.Save()
+
+        Try
+
+            Dim Mess As New Mail.MailMessage
+            Dim Attach As Mail.Attachment
+            Dim Client As Mail.SmtpClient
+
+            ' Structure du message : 
+            Mess.From = New Mail.MailAddress(Me.TextBoxFrom.Text)
+            ' An address that cannot be parsed throws here and ends in the failure message.
+            Mess.To.Add(Me.TextBoxTo.Text)
+            Mess.Subject = Me.TextBoxObjet.Text
+            Mess.Body = Me.TextBoxMessage.Text
+
+            ' nom du fichier CSV
+            If String.IsNullOrEmpty(csv.CurrentFile) Then
+                ' On demande le nom du projet si pas chargé déjà
+                Dim Dlg As New SaveFileDialog()
+                ' Paramétrage
+                Dlg.FileName = ""
+                Dlg.Filter = "CSV files (*.csv)|*.csv"
+                If Dlg.ShowDialog() = DialogResult.OK Then
+                    csv.CurrentFile = Dlg.FileName
+                    csv.TitreFichier()
+                    csv.EcritCSV(csv.CurrentFile, True, etat) ' ajout du dernier enregistrement
+                End If
+            End If
+            ' If the save dialog was cancelled, CurrentFile is still empty, this constructor
+            ' throws, and the failure message is shown.
+            Attach = New Mail.Attachment(csv.CurrentFile)
+            Mess.Attachments.Add(Attach)
+
+            ' sert à préparer l'envoi
+            Client = New Mail.SmtpClient(Me.TextBoxSMTP.Text)
+            ' Envoi ...
+            Client.Send(Mess)
+
+            If etat = True Then
+                MessageBox.Show(My.Resources.MsgOK)
+            Else
+                MessageBox.Show(My.Resources.MsgFail)
+            End If
+        Catch ex As Exception
+            MessageBox.Show(My.Resources.MsgFail)
+        End Try
+
+    End Sub
+
+End Class
