@@ -5,15 +5,15 @@ Public Class FormsTests
         Dim Texte As String = Nothing
         Dim Minuterie As New Timer With {.Interval = 100}
         AddHandler Minuterie.Tick, Sub()
-                                       For Each Boite As Form In Application.OpenForms
-                                           If Boite.GetType().Name = "MessageBoxForm" Then
-                                               Texte = Boite.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Boite)
-                                               Minuterie.Stop()
-                                               Boite.Close()
-                                               Exit For
-                                           End If
-                                       Next
-                                   End Sub
+            For Each Boite As Form In Application.OpenForms
+                If Boite.GetType().Name = "MessageBoxForm" Then
+                    Texte = Boite.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Boite)
+                    Minuterie.Stop()
+                    Boite.Close()
+                    Exit For
+                End If
+            Next
+        End Sub
         Minuterie.Start()
         Action()
         Minuterie.Stop()
@@ -22,21 +22,21 @@ Public Class FormsTests
 
     <Fact>
     Public Sub F1SurLeMailAfficheLAide()
-        Dim Mail = RENSAREN.My.MyProject.Forms.FormMail
+        Dim Mail = MyProject.Forms.FormMail
         Mail.Show()
-        Dim OnKeyDown = GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-        Assert.Equal(RENSAREN.My.Resources.Aide, TexteBoite(Sub() OnKeyDown.Invoke(Mail, {New KeyEventArgs(Keys.F1)})))
+        Dim OnKeyDown = GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance)
+        Assert.Equal(Resources.Aide, TexteBoite(Sub() OnKeyDown.Invoke(Mail, {New KeyEventArgs(Keys.F1)})))
         Mail.Close()
     End Sub
 
     <Fact>
     Public Sub LeMailRappelleSesChampsEtSesBulles()
-        RENSAREN.My.Settings.Mail_From = "de@exemple.fr"
-        RENSAREN.My.Settings.Mail_To = "a@exemple.fr"
-        RENSAREN.My.Settings.Mail_SMTP = "localhost"
-        RENSAREN.My.Settings.Mail_Object = "Objet"
-        RENSAREN.My.Settings.Mail_Message = "Message"
-        Dim Mail = RENSAREN.My.MyProject.Forms.FormMail
+        Settings.Mail_From = "de@exemple.fr"
+        Settings.Mail_To = "a@exemple.fr"
+        Settings.Mail_SMTP = "localhost"
+        Settings.Mail_Object = "Objet"
+        Settings.Mail_Message = "Message"
+        Dim Mail = MyProject.Forms.FormMail
         Mail.Show()
         For Each Champ In {Mail.TextBoxFrom, Mail.TextBoxTo, Mail.TextBoxSMTP, Mail.TextBoxObjet, Mail.TextBoxMessage}
             Assert.NotEmpty(Tip.BulleMail.GetToolTip(Champ))
@@ -48,21 +48,21 @@ Public Class FormsTests
     <Fact>
     Public Sub EnvoiDuFichierCSV()
         csv.CurrentFile = IO.Path.GetTempFileName()
-        Dim Mail = RENSAREN.My.MyProject.Forms.FormMail
+        Dim Mail = MyProject.Forms.FormMail
         Mail.TextBoxFrom.Text = "de@exemple.fr"
         Mail.TextBoxTo.Text = "a@exemple.fr"
         Mail.TextBoxSMTP.Text = "localhost"
         Mail.TextBoxObjet.Text = "Projet"
         Mail.TextBoxMessage.Text = "Ci-joint"
-        Assert.Equal(RENSAREN.My.Resources.MsgOK, TexteBoite(Sub() Mail.ButtonEnvoi_Click(Nothing, Nothing)))
-        Assert.Equal({"de@exemple.fr", "a@exemple.fr", "localhost", "Projet", "Ci-joint"}, {RENSAREN.My.Settings.Mail_From, RENSAREN.My.Settings.Mail_To, RENSAREN.My.Settings.Mail_SMTP, RENSAREN.My.Settings.Mail_Object, RENSAREN.My.Settings.Mail_Message})
+        Assert.Equal(Resources.MsgOK, TexteBoite(Sub() Mail.ButtonEnvoi_Click(Nothing, Nothing)))
+        Assert.Equal({"de@exemple.fr", "a@exemple.fr", "localhost", "Projet", "Ci-joint"}, {Settings.Mail_From, Settings.Mail_To, Settings.Mail_SMTP, Settings.Mail_Object, Settings.Mail_Message})
         Mail.TextBoxTo.Text = ""
-        Assert.Equal(RENSAREN.My.Resources.MsgFail, TexteBoite(Sub() Mail.ButtonEnvoi_Click(Nothing, Nothing)))
+        Assert.Equal(Resources.MsgFail, TexteBoite(Sub() Mail.ButtonEnvoi_Click(Nothing, Nothing)))
     End Sub
 
     <Fact>
     Public Sub EcritCSVAjouteLeDernierEnregistrement()
-        Dim Grille = RENSAREN.My.MyProject.Forms.FormMain.DataGridView1
+        Dim Grille = MyProject.Forms.FormMain.DataGridView1
         Grille.Rows.Add("a", "1")
         Grille.Rows.Add("b", "2")
         Dim Fichier = IO.Path.GetTempFileName()

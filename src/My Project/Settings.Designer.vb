@@ -1,9 +1,9 @@
 Namespace My
 
     Partial Friend NotInheritable Class MySettings
-        Inherits Global.System.Configuration.ApplicationSettingsBase
+        Inherits ApplicationSettingsBase
 
-        Private Shared defaultInstance As MySettings = CType(Global.System.Configuration.ApplicationSettingsBase.Synchronized(New MySettings()), MySettings)
+        Private Shared defaultInstance As MySettings = CType(ApplicationSettingsBase.Synchronized(New MySettings()), MySettings)
 
         Public Shared ReadOnly Property [Default]() As MySettings
             Get
@@ -11,7 +11,7 @@ Namespace My
             End Get
         End Property
 
-        <Global.System.Configuration.UserScopedSettingAttribute()> _
+        <UserScopedSetting()> _
         Public Property Mail_From() As String
             Get
                 Return CType(Me("Mail_From"), String)
@@ -21,7 +21,7 @@ Namespace My
             End Set
         End Property
 
-        <Global.System.Configuration.UserScopedSettingAttribute()> _
+        <UserScopedSetting()> _
         Public Property Mail_To() As String
             Get
                 Return CType(Me("Mail_To"), String)
@@ -31,7 +31,7 @@ Namespace My
             End Set
         End Property
 
-        <Global.System.Configuration.UserScopedSettingAttribute()> _
+        <UserScopedSetting()> _
         Public Property Mail_SMTP() As String
             Get
                 Return CType(Me("Mail_SMTP"), String)
@@ -41,7 +41,7 @@ Namespace My
             End Set
         End Property
 
-        <Global.System.Configuration.UserScopedSettingAttribute()> _
+        <UserScopedSetting()> _
         Public Property Mail_Object() As String
             Get
                 Return CType(Me("Mail_Object"), String)
@@ -51,7 +51,7 @@ Namespace My
             End Set
         End Property
 
-        <Global.System.Configuration.UserScopedSettingAttribute()> _
+        <UserScopedSetting()> _
         Public Property Mail_Message() As String
             Get
                 Return CType(Me("Mail_Message"), String)
@@ -66,9 +66,9 @@ Namespace My
     <Global.Microsoft.VisualBasic.HideModuleNameAttribute()> _
     Friend Module MySettingsProperty
 
-        Friend ReadOnly Property Settings() As Global.RENSAREN.My.MySettings
+        Friend ReadOnly Property Settings() As MySettings
             Get
-                Return Global.RENSAREN.My.MySettings.Default
+                Return MySettings.Default
             End Get
         End Property
 
