@@ -63,12 +63,15 @@ Public Class FormMail
             ' If the save dialog was cancelled, CurrentFile is still empty, this constructor
             ' throws, and the failure message is shown.
             Attach = New Mail.Attachment(csv.CurrentFile)
-            Mess.Attachments.Add(Attach)
+            ' Libéré après l'envoi, réussi ou non, pour ne pas garder le fichier CSV ouvert
+            Using Attach
+                Mess.Attachments.Add(Attach)
 
-            ' sert à préparer l'envoi
-            Client = New Mail.SmtpClient(Me.TextBoxSMTP.Text)
-            ' Envoi ...
-            Client.Send(Mess)
+                ' sert à préparer l'envoi
+                Client = New Mail.SmtpClient(Me.TextBoxSMTP.Text)
+                ' Envoi ...
+                Client.Send(Mess)
+            End Using
 
             If etat = True Then
                 MessageBox.Show(My.Resources.MsgOK)

@@ -55,6 +55,9 @@ Public Class FormsTests
         Mail.TextBoxObjet.Text = "Projet"
         Mail.TextBoxMessage.Text = "Ci-joint"
         Assert.Equal(Resources.MsgOK, TexteBoite(Sub() Mail.ButtonEnvoi_Click(Nothing, Nothing)))
+        Dim Etat = True
+        csv.EcritCSV(csv.CurrentFile, True, Etat)
+        Assert.True(Etat)
         Assert.Equal({"de@exemple.fr", "a@exemple.fr", "localhost", "Projet", "Ci-joint"}, {Settings.Mail_From, Settings.Mail_To, Settings.Mail_SMTP, Settings.Mail_Object, Settings.Mail_Message})
         Mail.TextBoxTo.Text = ""
         Assert.Equal(Resources.MsgFail, TexteBoite(Sub() Mail.ButtonEnvoi_Click(Nothing, Nothing)))
