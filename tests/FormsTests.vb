@@ -56,6 +56,7 @@ Public Class FormsTests
         Mail.TextBoxMessage.Text = "Ci-joint"
         Assert.Equal(Resources.MsgOK, TexteBoite(Sub() Mail.ButtonEnvoi_Click(Nothing, Nothing)))
         Dim Etat = True
+        MyProject.Forms.FormMain.DataGridView1.Rows.Add("c", "3")
         csv.EcritCSV(csv.CurrentFile, True, Etat)
         Assert.True(Etat)
         Assert.Equal({"de@exemple.fr", "a@exemple.fr", "localhost", "Projet", "Ci-joint"}, {Settings.Mail_From, Settings.Mail_To, Settings.Mail_SMTP, Settings.Mail_Object, Settings.Mail_Message})
