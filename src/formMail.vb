@@ -2,8 +2,7 @@ Public Class FormMail
     Public etat As Boolean
 
     Private Sub FormMail_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
-        ' Reaches the form even when a text box has focus only because the designer sets
-        ' KeyPreview to True.
+        ' KeyPreview (à True dans le concepteur) amène F1 ici même depuis une zone de texte
         If e.KeyCode = Keys.F1 Then FormMain.AideToolStripMenuItem_Click(sender, e)
     End Sub
 
@@ -21,8 +20,7 @@ Public Class FormMail
     End Sub
 
     Public Sub ButtonEnvoi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonEnvoi.Click
-        ' This local hides the public field. It starts True, and only the CSV write below is
-        ' handed it, so the final message also reflects that write.
+        ' Cette variable locale masque le champ public ; seule l'écriture du CSV peut la mettre à False
         Dim etat As Boolean = True
 
         ' Mémorisation des chaines
@@ -31,7 +29,7 @@ Public Class FormMail
         My.Settings.Mail_SMTP = Me.TextBoxSMTP.Text
         My.Settings.Mail_Object = Me.TextBoxObjet.Text
         My.Settings.Mail_Message = Me.TextBoxMessage.Text
-        ' Saved before sending, so the entered values persist even when the send fails.
+        ' Enregistrées avant l'envoi, pour être gardées même s'il échoue
         My.Settings.Save()
 
         Try
@@ -42,7 +40,7 @@ Public Class FormMail
 
             ' Structure du message : 
             Mess.From = New Mail.MailAddress(Me.TextBoxFrom.Text)
-            ' An address that cannot be parsed throws here and ends in the failure message.
+            ' Une adresse invalide lève ici une exception : message d'échec
             Mess.To.Add(Me.TextBoxTo.Text)
             Mess.Subject = Me.TextBoxObjet.Text
             Mess.Body = Me.TextBoxMessage.Text
@@ -60,8 +58,7 @@ Public Class FormMail
                     csv.EcritCSV(csv.CurrentFile, True, etat) ' ajout du dernier enregistrement
                 End If
             End If
-            ' If the save dialog was cancelled, CurrentFile is still empty, this constructor
-            ' throws, and the failure message is shown.
+            ' Si l'enregistrement a été annulé, CurrentFile est vide : exception et message d'échec
             Attach = New Mail.Attachment(csv.CurrentFile)
             ' Libéré après l'envoi, réussi ou non, pour ne pas garder le fichier CSV ouvert
             Using Attach
